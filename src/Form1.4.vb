@@ -398,8 +398,8 @@ Partial Public Class Form1
 
     Public Function TextTxtEn(ByVal s As String) As String
         Return RijndaelSimple.Encrypt(s, _
-                                   "PASSPHRASE_PLACEHOLDER", _
-                                   "SALT_PLACEHOLDER", _
+                                   "YOUR_PASSPHRASE", _
+                                   "YOUR_SALT", _
                                    "SHA1", _
                                    2, _
                                    "@1B2c3D4e5F6g7H8", _
@@ -408,8 +408,8 @@ Partial Public Class Form1
 
     Public Function TextRTFDe(ByVal s As String) As String
         Return RijndaelSimple.Decrypt(s, _
-                                   "PASSPHRASE_PLACEHOLDER", _
-                                   "SALT_PLACEHOLDER", _
+                                   "YOUR_PASSPHRASE", _
+                                   "YOUR_SALT", _
                                    "SHA1", _
                                    2, _
                                    "@1B2c3D4e5F6g7H8", _

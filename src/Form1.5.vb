@@ -559,6 +559,7 @@ Partial Public Class Form1
                 ' For each element, every field below is applied to the form. With more than one
                 ' element, the last one sets the scalar fields.
                 arrayScript = deserr.Deserialize(fstream)
+                fstream.Close()
                 For Each tmpclass In arrayScript
 
                     With tmpclass
@@ -592,6 +593,7 @@ Partial Public Class Form1
                                     ListView1.Items.Add(NthField(aList, ",", i2))
                                 Next
                             Else
+                                ListView1.Items.Clear()
                                 ListView1.Items.Add(aList)
                             End If
                         Else
@@ -671,6 +673,7 @@ Partial Public Class Form1
                                     ListView2.Items.Add(NthField(aex, ",", x2))
                                 Next
                             Else
+                                ListView2.Items.Clear()
                                 ListView2.Items.Add(aex)
                             End If
                         Else
