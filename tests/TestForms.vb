@@ -5,8 +5,8 @@ Imports isScript
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Joins the tests to the program as it runs: the default instance Form1, its own (private)
-''' handlers, and a temporary settings folder in place of the user's.
+''' Joins the tests to the program as it runs: the default instances Form1 and Preferences1, their
+''' own (private) handlers, and a temporary settings folder in place of the user's.
 ''' </summary>
 Module TestForms
 
@@ -19,17 +19,33 @@ Module TestForms
         Return folder
     End Function
 
-    ''' <summary>The settings folder of the program: ConfigHome\BelteZo\isScript.</summary>
+    ''' <summary>The settings folder of the program: ConfigHome/BelteZo/isScript.</summary>
     Public ReadOnly Property AppFolder As String
         Get
             Return Path.Combine(ConfigHome, "BelteZo", "isScript")
         End Get
     End Property
 
+    Private Loaded As Boolean
+
+    ''' <summary>
+    ''' The program's main window, shown once (its Load and Shown run). Shown opens the test host's
+    ''' own arguments as a project file, and the box that says they are none is closed.
+    ''' </summary>
     Public ReadOnly Property Main As Form1
         Get
-            Dim unused As String = ConfigHome
-            Return Global.isScript.My.MyProject.Forms.Form1
+            Dim form As Form1 = Global.isScript.My.MyProject.Forms.Form1
+            If Not Loaded And ConfigHome <> "" Then
+                Loaded = True
+                WhileModal(Sub() form.Show(), Sub(box) box.Close())
+            End If
+            Return form
+        End Get
+    End Property
+
+    Public ReadOnly Property Prefs As Preferences1
+        Get
+            Return Global.isScript.My.MyProject.Forms.Preferences1
         End Get
     End Property
 
@@ -37,5 +53,59 @@ Module TestForms
     Public Sub Raise(form As Object, handler As String, Optional e As EventArgs = Nothing)
         form.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(form, New Object() {form, If(e, EventArgs.Empty)})
     End Sub
+
+    ''' <summary>
+    ''' Runs action, which opens a modal window (a dialog or a message box), and hands that window
+    ''' to answer while it is open; answer must close it. Returns the window's caption, or Nothing
+    ''' when none opened.
+    ''' </summary>
+    Public Function WhileModal(action As Action, answer As Action(Of Form)) As String
+        Dim caption As String = Nothing
+        Dim timer As New Timer() With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each open As Form In Application.OpenForms
+                                       If open.Modal Then
+                                           timer.Stop()
+                                           caption = open.Text
+                                           answer(open)
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        action()
+        timer.Dispose()
+        Return caption
+    End Function
+
+    ''' <summary>File > Open, choosing file in the program's own file dialog.</summary>
+    Public Sub OpenWithDialog(file As String)
+        WhileModal(Sub() Raise(Main, "OpenToolStripMenuItem_Click"),
+                   Sub(dialog)
+                       dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.Text = "").Text = file
+                       dialog.Controls.OfType(Of Button)().First(Function(button) button.Text = "Open").PerformClick()
+                   End Sub)
+    End Sub
+
+    ''' <summary>A new empty folder for a test's own files.</summary>
+    Public Function NewFolder() As String
+        Dim folder As String = Path.Combine(ConfigHome, Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    ''' <summary>Writes a file in folder and returns its path.</summary>
+    Public Function NewFile(folder As String, name As String) As String
+        Dim file As String = Path.Combine(folder, name)
+        IO.File.WriteAllText(file, name)
+        Return file
+    End Function
+
+    ''' <summary>Reads one element of settings.xml.</summary>
+    Public Function Setting(name As String) As String
+        Dim doc As New Xml.XmlDocument()
+        doc.Load(Main.settingsxml0)
+        Return doc.SelectSingleNode("Data/" & name).InnerText
+    End Function
 
 End Module
