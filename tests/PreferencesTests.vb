@@ -19,16 +19,18 @@ Public Class PreferencesTests
         WriteSetting("Set11", "Acme & Co")
         WriteSetting("Set22", Prefs.TextTxtEn("old pw"))
         Raise(Main, "PreferencesToolStripMenuItem_Click")
-        Assert.False(Main.Enabled)
-        Assert.True(Prefs.CheckBox02.Checked)
-        Assert.Equal("Acme & Co", Prefs.CompanyBoxF1.Text)
-        Assert.Equal("old pw", Prefs.PassBoxF1.Text)
-
-        Prefs.CheckBox01.Checked = True
-        Prefs.CompanyBoxF1.Text = "NewCo"
-        Prefs.SetupBoxF1.Text = ""
-        Prefs.PassBoxF1.Text = "new pw"
-        Raise(Prefs, "OKButton1_Click")
+        Try
+            Assert.False(Main.Enabled)
+            Assert.True(Prefs.CheckBox02.Checked)
+            Assert.Equal("Acme & Co", Prefs.CompanyBoxF1.Text)
+            Assert.Equal("old pw", Prefs.PassBoxF1.Text)
+            Prefs.CheckBox01.Checked = True
+            Prefs.CompanyBoxF1.Text = "NewCo"
+            Prefs.SetupBoxF1.Text = ""
+            Prefs.PassBoxF1.Text = "new pw"
+        Finally
+            Raise(Prefs, "OKButton1_Click")
+        End Try
 
         Assert.True(Main.Enabled)
         Assert.Equal({"1", "NewCo", "0"}, {Setting("Set01"), Setting("Set11"), Setting("Set14")})
@@ -43,23 +45,26 @@ Public Class PreferencesTests
     <Fact>
     Public Sub AddEditAndDeleteRewriteTheApplicationList()
         Raise(Main, "PreferencesToolStripMenuItem_Click")
-        Prefs.TabControl1.SelectedTab = Prefs.TabPage3
-        Prefs.ListView1.Items.Clear()
-        Prefs.AddBoxF1.Text = "Gamma"
-        Raise(Prefs, "AddButton1_Click")
-        Assert.Equal({"Gamma"}, AppNames())
+        Try
+            Prefs.TabControl1.SelectedTab = Prefs.TabPage3
+            Prefs.ListView1.Items.Clear()
+            Prefs.AddBoxF1.Text = "Gamma"
+            Raise(Prefs, "AddButton1_Click")
+            Assert.Equal({"Gamma"}, AppNames())
 
-        Prefs.AddBoxF1.Text = "GAMMA"
-        Assert.NotNull(WhileModal(Sub() Raise(Prefs, "AddButton1_Click"), Sub(box) box.Close()))
-        Assert.Equal({"Gamma"}, AppNames())
+            Prefs.AddBoxF1.Text = "GAMMA"
+            Assert.NotNull(WhileModal(Sub() Raise(Prefs, "AddButton1_Click"), Sub(box) box.Close()))
+            Assert.Equal({"Gamma"}, AppNames())
 
-        Prefs.ListView1.Items(0).Selected = True
-        Prefs.AddBoxF1.Text = "Delta"
-        Raise(Prefs, "EditButton1_Click")
-        Assert.Equal({"Delta"}, AppNames())
-        Raise(Prefs, "DeleteButton1_Click")
-        Assert.Empty(AppNames())
-        Raise(Prefs, "OKButton1_Click")
+            Prefs.ListView1.Items(0).Selected = True
+            Prefs.AddBoxF1.Text = "Delta"
+            Raise(Prefs, "EditButton1_Click")
+            Assert.Equal({"Delta"}, AppNames())
+            Raise(Prefs, "DeleteButton1_Click")
+            Assert.Empty(AppNames())
+        Finally
+            Raise(Prefs, "OKButton1_Click")
+        End Try
     End Sub
 
 End Class
