@@ -2,10 +2,6 @@ Imports isScript
 
 Public Class FormHelperTests
 
-    Private Shared Function Items(list As ListView) As String()
-        Return list.Items.Cast(Of ListViewItem)().Select(Function(item) item.Text).ToArray()
-    End Function
-
     Private Shared Sub Drop(ParamArray paths As String())
         Raise(Main, "ListView1_DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, paths), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
     End Sub

@@ -26,10 +26,6 @@ Public Class ProjectFileTests
         End Using
     End Function
 
-    Private Shared Function Items(list As ListView) As String()
-        Return list.Items.Cast(Of ListViewItem)().Select(Function(item) item.Text).ToArray()
-    End Function
-
     Private Shared Function SaveEnabled() As Boolean
         Raise(Main, "MenuItemsT2_Tick")
         Return Main.SaveToolStripMenuItem.Enabled

@@ -101,6 +101,11 @@ Module TestForms
         Return file
     End Function
 
+    ''' <summary>The captions of a list's items.</summary>
+    Public Function Items(list As ListView) As String()
+        Return list.Items.Cast(Of ListViewItem)().Select(Function(item) item.Text).ToArray()
+    End Function
+
     ''' <summary>Reads one element of settings.xml.</summary>
     Public Function Setting(name As String) As String
         Dim doc As New Xml.XmlDocument()
