@@ -15,6 +15,12 @@ Namespace FocusedTBox
         ' The colour the box had before it took focus, put back when focus leaves.
         Private LeaveColor As Color
 
+        Public Sub New()
+            ' Mono gives a TextBox a built-in ContextMenu, shown in place of the ContextMenuStrip
+            ' the forms set; dropping it lets their Lowercase and Uppercase menu be reached.
+            ContextMenu = Nothing
+        End Sub
+
         Protected Overrides Sub OnEnter(ByVal e As EventArgs)
             LeaveColor = BackColor
             BackColor = EnterFocusColor
