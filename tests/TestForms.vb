@@ -106,10 +106,10 @@ Module TestForms
         Return list.Items.Cast(Of ListViewItem)().Select(Function(item) item.Text).ToArray()
     End Function
 
-    ''' <summary>Reads one element of settings.xml.</summary>
+    ''' <summary>Reads one element of the program's settings.xml.</summary>
     Public Function Setting(name As String) As String
         Dim doc As New Xml.XmlDocument()
-        doc.Load(Main.settingsxml0)
+        doc.Load(Path.Combine(AppFolder, "settings.xml"))
         Return doc.SelectSingleNode("Data/" & name).InnerText
     End Function
 
