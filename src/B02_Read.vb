@@ -73,7 +73,7 @@ Module B02_Read
     ''' </summary>
     Public Sub ReadSettings()
     Try
-            Dim reader As Xml.XmlTextReader = New Xml.XmlTextReader(Form1.settingsxml0)
+            Using reader As Xml.XmlTextReader = New Xml.XmlTextReader(Form1.settingsxml0)
             ' With no resolver, the reader does not fetch external files or resources that the
             ' settings file's document type declaration points to.
             reader.XmlResolver = Nothing
@@ -143,7 +143,7 @@ Module B02_Read
 
                 End Select
             Loop
-            reader.Close()
+            End Using
         Catch exterr As Exception
             ' Shown for any exception, including a missing or locked file, malformed XML, or a bad
             ' number in WinTop or WinHeight.

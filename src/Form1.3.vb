@@ -11,7 +11,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Close if more than one
-        If System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess.ProcessName).Length > 1 Then Application.Exit()
+        If System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess.ProcessName).Length > 1 Then Application.Exit() : Exit Sub
         'Create directory
         Dim folder As String = Path.GetFullPath(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & CompanyFolder)
         ' The company folder is created first because the application folder sits beneath it.
@@ -321,11 +321,10 @@ Partial Public Class Form1
 
     'Handles AboutMyAppToolStripMenuItem.Click ( in Form1.vb )
     Private Sub AboutMyAppToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutMyAppToolStripMenuItem.Click
-        ' ShowDialog returns only after Startup1 closes, so the two placement lines below run
-        ' after it has been shown and closed.
-        Startup1.ShowDialog()
+        ' Placed before ShowDialog, which returns only after Startup1 closes.
         Startup1.Top = Me.Top + 100
         Startup1.Left = CInt(Me.Left + (Me.Width - Startup1.Width) / 2)
+        Startup1.ShowDialog()
     End Sub
 
 #End Region
@@ -425,18 +424,18 @@ Partial Public Class Form1
 
     'Handles LowercaseToolStripMenuItem.Click ( in Form1.vb )
     Private Sub LowercaseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LowercaseToolStripMenuItem.Click
-        ' The focused control is converted to a TextBox, so this only works while a TextBox has
-        ' focus. The whole text is converted, not just the selection.
+        ' Only a focused TextBox is changed, and any other focused control is left alone. The
+        ' whole text is converted, not just the selection.
         Dim x As TextBox
-        x = Me.ActiveControl
-        x.Text = x.Text.ToLower
+        x = TryCast(Me.ActiveControl, TextBox)
+        If x IsNot Nothing Then x.Text = x.Text.ToLower
     End Sub
 
     'Handles UppercaseToolStripMenuItem.Click ( in Form1.vb )
     Private Sub UppercaseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UppercaseToolStripMenuItem.Click
         Dim x As TextBox
-        x = Me.ActiveControl
-        x.Text = x.Text.ToUpper
+        x = TryCast(Me.ActiveControl, TextBox)
+        If x IsNot Nothing Then x.Text = x.Text.ToUpper
     End Sub
 
 #End Region

@@ -97,7 +97,7 @@ Partial Public Class Form1
         Dim versionA, Ver3 As String
         Dim Ver2 As New ArrayList
         For Each Versions In lvs
-            versionA = Replace(Replace(Replace(Replace(Replace(Versions.SelectSingleNode("AppName").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
+            versionA = Versions.SelectSingleNode("AppName").InnerText
             Dim i As Integer = Ver2.Add(versionA)
             If set005 = "1" Then Ver2.Sort()
         Next
@@ -152,8 +152,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RemoveToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles RemoveToolStripMenuItem1.Click
-        Dim index As Integer = ListView1.SelectedItems(0).Index
-        ListView1.Items.RemoveAt(index)
+        If ListView1.SelectedItems.Count >= 1 Then
+            Dim index As Integer = ListView1.SelectedItems(0).Index
+            ListView1.Items.RemoveAt(index)
+        End If
     End Sub
 
     Private Sub RemoveAllToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles RemoveAllToolStripMenuItem1.Click
@@ -233,7 +235,7 @@ Partial Public Class Form1
         Dim AAAA, AAAA2 As String
         AAAA = System.IO.Path.GetFileName(f)
         AAAA2 = System.IO.Path.GetFileNameWithoutExtension(f)
-        AAAA1t = (Replace(Replace(AAAA, AAAA2, ""), ".", ""))
+        AAAA1t = Mid(AAAA, Len(AAAA2) + 2)
         Return AAAA1t
     End Function
 
@@ -360,8 +362,8 @@ Partial Public Class Form1
         Try
             B1 = CountFields(FTypesBoxF2.Text, ",")
             For FT3 As Integer = 1 To B1
-                FT1 = NthField(FTypesBoxF2.Text, ",", FT3)
-                ListView2.Items.Add(Replace(FT1, " ", ""))
+                FT1 = Replace(NthField(FTypesBoxF2.Text, ",", FT3), " ", "")
+                If FT1 <> "" And Not ListView2.Items.Cast(Of ListViewItem)().Any(Function(item) item.Text = FT1) Then ListView2.Items.Add(FT1)
             Next
             If set009 = "1" Then FTypesBoxF2.Text = ""
         Catch ex As Exception
@@ -370,8 +372,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RemoveToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RemoveToolStripMenuItem.Click
-        Dim index As Integer = ListView2.SelectedItems(0).Index
-        ListView2.Items.RemoveAt(index)
+        If ListView2.SelectedItems.Count >= 1 Then
+            Dim index As Integer = ListView2.SelectedItems(0).Index
+            ListView2.Items.RemoveAt(index)
+        End If
     End Sub
 
     Private Sub RemoveAllToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RemoveAllToolStripMenuItem.Click

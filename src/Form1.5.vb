@@ -301,7 +301,7 @@ Partial Public Class Form1
         If sDirectory = ComboBox1.Text Then
             ISS_App7 = "DefaultDirName={pf}\{#MyAppName}" + vbCrLf
         Else
-            ISS_App7 = "DefaultDirName={pf}\" + CompanyBoxF1.Text + "/" + ComboBox1.Text + vbCrLf
+            ISS_App7 = "DefaultDirName={pf}\" + sDirectory + vbCrLf
         End If
 
         ' CheckBox3 works inverted: checked leaves out DisableDirPage, so the directory page is
@@ -558,8 +558,9 @@ Partial Public Class Form1
                 Dim tmpclass As isScript
                 ' For each element, every field below is applied to the form. With more than one
                 ' element, the last one sets the scalar fields.
-                arrayScript = deserr.Deserialize(fstream)
-                fstream.Close()
+                Using fstream
+                    arrayScript = deserr.Deserialize(fstream)
+                End Using
                 For Each tmpclass In arrayScript
 
                     With tmpclass
@@ -685,6 +686,10 @@ Partial Public Class Form1
                     End With
 
                 Next
+                ToolStripStatusLabel1.Text = "Data loaded sucessfully...  "
+                ToolStripStatusLabel1.ForeColor = Color.CornflowerBlue
+                ToolStripStatusLabel1.Visible = True
+                StatusT1.Enabled = True
 
             Catch ex As Exception
                 MsgBox("An error has occurred: " & ex.Message)
@@ -696,10 +701,6 @@ Partial Public Class Form1
             Finally
                 ' The Finally block runs whether or not the Catch ran, and restores the cursor in
                 ' both cases.
-                ToolStripStatusLabel1.Text = "Data loaded sucessfully...  "
-                ToolStripStatusLabel1.ForeColor = Color.CornflowerBlue
-                ToolStripStatusLabel1.Visible = True
-                StatusT1.Enabled = True
                 Me.Cursor = Cursors.Default
 
             End Try

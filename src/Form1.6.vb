@@ -18,8 +18,9 @@ Partial Public Class Form1
             Dim serializer As XmlSerializer = New XmlSerializer(GetType(isScript()))
             Dim stream As FileStream = New FileStream(xDocPath, FileMode.Open)
             Dim novo() As isScript
-            novo = CType(serializer.Deserialize(stream), isScript())
-            stream.Close()
+            Using stream
+                novo = CType(serializer.Deserialize(stream), isScript())
+            End Using
             ' Each entry overwrites the same controls, so with several entries the last one's
             ' values stay on screen. The save handlers always write exactly one entry.
             For Each scripts As isScript In novo
@@ -153,17 +154,17 @@ Partial Public Class Form1
                 xfile = xDocPath
 
             Next
+
+            ToolStripStatusLabel1.Text = "Data loaded sucessfully...  "
+            ToolStripStatusLabel1.ForeColor = Color.CornflowerBlue
+            ToolStripStatusLabel1.Visible = True
+            StatusT1.Enabled = True
         Catch eX As Exception
             MsgBox("An error has occurred: " & eX.Message)
             Cursor = Cursors.Default
             xfile = ""
 
         Finally
-
-            ToolStripStatusLabel1.Text = "Data loaded sucessfully...  "
-            ToolStripStatusLabel1.ForeColor = Color.CornflowerBlue
-            ToolStripStatusLabel1.Visible = True
-            StatusT1.Enabled = True
 
             Cursor = Cursors.Default
         End Try
@@ -297,14 +298,13 @@ Partial Public Class Form1
             Xserializer.Serialize(stream, novo)
 
             stream.Close()
-
-        Catch eX As Exception
-            MsgBox("An error has occurred: " & eX.Message)
-        Finally
             ToolStripStatusLabel1.Text = "Saved...  "
             ToolStripStatusLabel1.ForeColor = Color.CornflowerBlue
             ToolStripStatusLabel1.Visible = True
             StatusT1.Enabled = True
+
+        Catch eX As Exception
+            MsgBox("An error has occurred: " & eX.Message)
         End Try
 
     End Sub
@@ -459,10 +459,6 @@ Partial Public Class Form1
 
                     stream.Close()
 
-                Catch eX As Exception
-                    MsgBox("An error has occurred: " & eX.Message)
-                Finally
-
                     ' From here on, Save writes to the name chosen in this dialog.
                     xfile = xdbs
 
@@ -470,6 +466,9 @@ Partial Public Class Form1
                     ToolStripStatusLabel1.ForeColor = Color.CornflowerBlue
                     ToolStripStatusLabel1.Visible = True
                     StatusT1.Enabled = True
+
+                Catch eX As Exception
+                    MsgBox("An error has occurred: " & eX.Message)
                 End Try
             End If
         End If

@@ -856,7 +856,7 @@ Public Class Preferences1
         xNodes = doc1.SelectNodes("Apps/Names")
 
         For Each xNode In xNodes
-            xData = (Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("AppName").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'"))
+            xData = xNode.SelectSingleNode("AppName").InnerText
             Dim xNew1 As ListViewItem = ListView1.Items.Add(xData)
             xNew1 = Nothing
         Next
@@ -1055,13 +1055,13 @@ Public Class Preferences1
     End Function
 
     ''' <summary>
-    ''' Returns the extension with no dot, for example "C:\x\readme.txt" gives "readme.txt" minus
-    ''' "readme", which is "txt". A name with no extension gives "".
+    ''' Returns the extension with no dot, for example "C:\x\readme.txt" gives what follows
+    ''' "readme." in "readme.txt", which is "txt". A name with no extension gives "".
     ''' </summary>
     Public Function xGetExt(ByVal f As String) As String
         Dim FILE_NAME As String = Path.GetFileName(f)
         Dim FILE_NAME1 As String = Path.GetFileNameWithoutExtension(f)
-        Dim result As String = Replace(Replace(FILE_NAME, FILE_NAME1, ""), ".", "")
+        Dim result As String = Mid(FILE_NAME, Len(FILE_NAME1) + 2)
         Return result
     End Function
 

@@ -23,6 +23,7 @@ Public Class Startup1
         MaximizeBox = False
         MinimizeBox = False
         ShowInTaskbar = False
+        StartPosition = FormStartPosition.Manual
     End Sub
 
     Private Sub Startup1_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -18,6 +18,9 @@ Public Class FormHelperTests
         Drop(first, second)
         Assert.Equal({first, second}, Items(f.ListView1))
 
+        f.ListView1.SelectedItems.Clear()
+        Raise(f, "RemoveToolStripMenuItem1_Click")
+        Assert.Equal({first, second}, Items(f.ListView1))
         f.ListView1.Items(0).Selected = True
         Raise(f, "RemoveToolStripMenuItem1_Click")
         Assert.Equal({second}, Items(f.ListView1))
@@ -44,6 +47,11 @@ Public Class FormHelperTests
         f.FTypesBoxF2.Text = "de,fg,  hi"
         Raise(f, "AddButton2_Click")
         Assert.Equal({"abc", "de", "fg", "hi"}, Items(f.ListView2))
+
+        Raise(f, "RemoveToolStripMenuItem_Click")
+        f.ListView2.Items(0).Selected = True
+        Raise(f, "RemoveToolStripMenuItem_Click")
+        Assert.Equal({"de", "fg", "hi"}, Items(f.ListView2))
     End Sub
 
     <Fact>

@@ -27,6 +27,10 @@ Public Class FormTests
         Assert.Equal("BETA TWO", f.VersionBoxF1.Text)
         Raise(f, "SelectAllToolStripMenuItem_Click")
         Assert.Equal("BETA TWO", f.VersionBoxF1.SelectedText)
+        f.ActiveControl = f.ComboBox1
+        Raise(f, "LowercaseToolStripMenuItem_Click")
+        Raise(f, "UppercaseToolStripMenuItem_Click")
+        Assert.Equal("BETA TWO", f.VersionBoxF1.Text)
     End Sub
 
     <Fact>

@@ -111,4 +111,17 @@ Public Class ProjectFileTests
         Assert.Equal("Saved", Read(file).aName)
     End Sub
 
+    <Fact>
+    Public Sub AProjectThatCannotBeReadStaysFreeAndSaveWithNoFileDoesNotSaySaved()
+        Dim f As Form1 = Main
+        Dim file As String = NewFile(NewFolder(), "broken.isc")
+        f.ToolStripStatusLabel1.Text = ""
+        OpenWithDialog(file, 1)
+        IO.File.WriteAllText(file, "rewritten")
+
+        Dim box As String = WhileModal(Sub() Raise(f, "SaveToolStripMenuItem_Click"), Sub(message) message.Close())
+        Assert.NotNull(box)
+        Assert.NotEqual("Saved...  ", f.ToolStripStatusLabel1.Text)
+    End Sub
+
 End Class

@@ -55,19 +55,21 @@ Module TestForms
     End Sub
 
     ''' <summary>
-    ''' Runs action, which opens a modal window (a dialog or a message box), and hands that window
-    ''' to answer while it is open; answer must close it. Returns the window's caption, or Nothing
-    ''' when none opened.
+    ''' Runs action, which opens modal windows (dialogs or message boxes) one after another, and
+    ''' hands each window to the next answer while it is open; an answer must close its window.
+    ''' Returns the first window's caption, or Nothing when none opened.
     ''' </summary>
-    Public Function WhileModal(action As Action, answer As Action(Of Form)) As String
+    Public Function WhileModal(action As Action, ParamArray answers() As Action(Of Form)) As String
         Dim caption As String = Nothing
+        Dim answered As New List(Of Form)
         Dim timer As New Timer() With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms
-                                       If open.Modal Then
-                                           timer.Stop()
-                                           caption = open.Text
-                                           answer(open)
+                                       If open.Modal And Not answered.Contains(open) Then
+                                           If caption Is Nothing Then caption = open.Text
+                                           answered.Add(open)
+                                           If answered.Count = answers.Length Then timer.Stop()
+                                           answers(answered.Count - 1)(open)
                                            Exit For
                                        End If
                                    Next
@@ -78,13 +80,20 @@ Module TestForms
         Return caption
     End Function
 
-    ''' <summary>File > Open, choosing file in the program's own file dialog.</summary>
-    Public Sub OpenWithDialog(file As String)
-        WhileModal(Sub() Raise(Main, "OpenToolStripMenuItem_Click"),
-                   Sub(dialog)
-                       dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.Text = "").Text = file
-                       dialog.Controls.OfType(Of Button)().First(Function(button) button.Text = "Open").PerformClick()
-                   End Sub)
+    ''' <summary>
+    ''' File > Open, choosing file in the program's own file dialog, then closing the given number
+    ''' of message boxes that follow.
+    ''' </summary>
+    Public Sub OpenWithDialog(file As String, Optional boxes As Integer = 0)
+        Dim answers As New List(Of Action(Of Form)) From {
+            Sub(dialog)
+                dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.Text = "").Text = file
+                dialog.Controls.OfType(Of Button)().First(Function(button) button.Text = "Open").PerformClick()
+            End Sub}
+        For i As Integer = 1 To boxes
+            answers.Add(Sub(box) box.Close())
+        Next
+        WhileModal(Sub() Raise(Main, "OpenToolStripMenuItem_Click"), answers.ToArray())
     End Sub
 
     ''' <summary>A new empty folder for a test's own files.</summary>
