@@ -317,10 +317,10 @@ Partial Public Class Form1
 
         Dim defpath As String
         ' "" and "0" both mean no default folder is set, so the dialog opens on the desktop.
-        If (B02_Read.set003 = "") Or (B02_Read.set003 = "0") Then
+        If (Settings.set003 = "") Or (Settings.set003 = "0") Then
             defpath = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
         Else
-            defpath = B02_Read.set003
+            defpath = Settings.set003
             ' A configured folder that no longer exists falls back to the application data folder.
             If Not Directory.Exists(defpath) Then
                 defpath = System.IO.Path.GetFullPath(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData))

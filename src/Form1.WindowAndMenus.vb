@@ -24,8 +24,8 @@ Partial Public Class Form1
             My.Computer.FileSystem.CreateDirectory(fold2)
         End If
         'Create settings.xml file if not there, then read it
-        B01_Settings.CreateSettings()
-        B02_Read.ReadSettings()
+        SettingsFile.CreateSettings()
+        Settings.ReadSettings()
         ' set0a and set0b must hold whole numbers, because CInt throws on other text.
         Me.Left = CInt(set0a)
         Me.Top = CInt(set0b)
@@ -321,10 +321,10 @@ Partial Public Class Form1
 
     'Handles AboutMyAppToolStripMenuItem.Click ( in Form1.vb )
     Private Sub AboutMyAppToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutMyAppToolStripMenuItem.Click
-        ' Placed before ShowDialog, which returns only after Startup1 closes.
-        Startup1.Top = Me.Top + 100
-        Startup1.Left = CInt(Me.Left + (Me.Width - Startup1.Width) / 2)
-        Startup1.ShowDialog()
+        ' Placed before ShowDialog, which returns only after AboutBox1 closes.
+        AboutBox1.Top = Me.Top + 100
+        AboutBox1.Left = CInt(Me.Left + (Me.Width - AboutBox1.Width) / 2)
+        AboutBox1.ShowDialog()
     End Sub
 
 #End Region

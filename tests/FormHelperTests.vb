@@ -59,15 +59,15 @@ Public Class FormHelperTests
         Dim f As Form1 = Main
         f.ListView2.Items.Clear()
         f.ListView2.Items.Add("abc")
-        B02_Read.set010 = "0"
+        Settings.set010 = "0"
         f.CompanyBoxF1.Text = "Co"
         f.ComboBox1.Text = "App"
         Assert.Equal({"Co/App", "App", "App"}, {f.DirectoryBoxF1.Text, f.DescrBoxF1.Text, f.iNameBoxF1.Text})
 
-        B02_Read.set010 = "1"
+        Settings.set010 = "1"
         f.ComboBox1.Text = "Tool"
         Assert.Equal({"Co/Tool", "Tool", "Tool.abc"}, {f.DirectoryBoxF1.Text, f.DescrBoxF1.Text, f.iNameBoxF1.Text})
-        B02_Read.set010 = "0"
+        Settings.set010 = "0"
     End Sub
 
     <Fact>

@@ -7,7 +7,7 @@ Public Class FormTests
         Dim shown As String = ""
         WhileModal(Sub() Raise(Main, "AboutMyAppToolStripMenuItem_Click"),
                    Sub(about)
-                       shown = CType(about, Startup1).InfoLabel1.Text
+                       shown = CType(about, AboutBox1).InfoLabel1.Text
                        about.Close()
                    End Sub)
         Assert.Contains("isScript", shown)
@@ -36,16 +36,16 @@ Public Class FormTests
     <Fact>
     Public Sub DefaultsButtonPutsTheSavedDefaultsBack()
         Dim f As Form1 = Main
-        B02_Read.set002 = "/out"
-        B02_Read.set011 = "Acme"
-        B02_Read.set012 = "0"
-        B02_Read.set014 = ""
-        B02_Read.set015 = "1"
-        B02_Read.set016 = "0"
-        B02_Read.set007 = "1"
-        B02_Read.set021 = "key.pfx"
-        B02_Read.set022 = "secret"
-        B02_Read.set023 = "profile"
+        Settings.set002 = "/out"
+        Settings.set011 = "Acme"
+        Settings.set012 = "0"
+        Settings.set014 = ""
+        Settings.set015 = "1"
+        Settings.set016 = "0"
+        Settings.set007 = "1"
+        Settings.set021 = "key.pfx"
+        Settings.set022 = "secret"
+        Settings.set023 = "profile"
         f.CheckBox9.Checked = False
 
         Raise(f, "ToolStripButton3_Click")
@@ -54,7 +54,7 @@ Public Class FormTests
         Assert.True(f.CheckBox3.Checked)
         Assert.False(f.CheckBox4.Checked)
         Assert.True(f.CheckBox9.Enabled And f.CheckBox9.Checked)
-        B02_Read.set022 = "0"
+        Settings.set022 = "0"
         Raise(f, "ToolStripButton3_Click")
         Assert.False(f.CheckBox9.Enabled)
     End Sub

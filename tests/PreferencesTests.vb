@@ -39,7 +39,7 @@ Public Class PreferencesTests
         Next
         Assert.NotEqual("new pw", Setting("Set22"))
         Assert.Equal("new pw", Prefs.TextRTFDe(Setting("Set22")))
-        Assert.Equal({"1", "NewCo", "0"}, {B02_Read.set001, B02_Read.set011, B02_Read.set014})
+        Assert.Equal({"1", "NewCo", "0"}, {Settings.set001, Settings.set011, Settings.set014})
     End Sub
 
     <Fact>

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Help > About: the program's title, version, copyright and description.
 ''' </summary>
-Public Class Startup1
+Public Class AboutBox1
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents InfoLabel1 As System.Windows.Forms.Label
@@ -26,7 +26,7 @@ Public Class Startup1
         StartPosition = FormStartPosition.Manual
     End Sub
 
-    Private Sub Startup1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub AboutBox1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Text = "About " & Form1.AppTitle
         InfoLabel1.Text = Form1.AppTitle & vbCrLf & "Version " & Form1.AppVersion & vbCrLf & Form1.AppCopyright & vbCrLf & vbCrLf & Form1.AppDescription
     End Sub

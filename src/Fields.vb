@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Splits the comma lists of a project file.
 ''' </summary>
-Module B03_Fields
+Module Fields
 
     ''' <summary>
     ''' The number of fields in text, for example 3 for "a,b,c" with separator ",".

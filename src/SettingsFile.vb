@@ -2,9 +2,9 @@ Imports System.IO
 Imports System.Xml
 
 ''' <summary>
-''' Creates the settings file that B02_Read reads, xSave rewrites, and the window handlers update.
+''' Creates the settings file that Settings reads, xSave rewrites, and the window handlers update.
 ''' </summary>
-Module B01_Settings
+Module SettingsFile
 
     ''' <summary>
     ''' Points Form1.settingsxml0 at settings.xml in the application folder and writes that file

@@ -2,7 +2,7 @@
 ''' Holds the values read from the settings file as module-level fields, so every part of the
 ''' program sees the latest values after ReadSettings runs.
 ''' </summary>
-Module B02_Read
+Module Settings
     ''' <summary>
     ''' Window left, top, width and height, in that order, kept as text.
     ''' </summary>
