@@ -400,7 +400,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Public Function TextTxtEn(ByVal s As String) As String
+    Public Function EncryptText(ByVal s As String) As String
         Return RijndaelSimple.Encrypt(s, _
                                    "YOUR_PASSPHRASE", _
                                    "YOUR_SALT", _
@@ -410,7 +410,7 @@ Partial Public Class Form1
                                    256)
     End Function
 
-    Public Function TextRTFDe(ByVal s As String) As String
+    Public Function DecryptText(ByVal s As String) As String
         Return RijndaelSimple.Decrypt(s, _
                                    "YOUR_PASSPHRASE", _
                                    "YOUR_SALT", _

@@ -335,7 +335,7 @@ Partial Public Class Form1
         If CheckBox9.Checked = True Then
             ' $q stands for a quote and $f for the file being signed in a SignTool line. This
             ' keeps the description quoted while the whole value stays one line.
-            ISS_App13 = "SignTool=Standard sign /f " + Chr(34) + set021 + Chr(34) + " /p " + TextRTFDe(set022) _
+            ISS_App13 = "SignTool=Standard sign /f " + Chr(34) + set021 + Chr(34) + " /p " + DecryptText(set022) _
             + " /d $q" + DescrBoxF1.Text + "$q $f" + vbCrLf
         Else
             ISS_App13 = ""

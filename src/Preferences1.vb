@@ -166,9 +166,9 @@ Public Class Preferences1
         If set022 = "" Or set022 = "0" Then
             PassBoxF1.Text = ""
         Else
-            ' Set22 holds the password encrypted by TextTxtEn. TextRTFDe can only read it back
+            ' Set22 holds the password encrypted by EncryptText. DecryptText can only read it back
             ' while both functions share the same arguments.
-            PassBoxF1.Text = TextRTFDe(set022)
+            PassBoxF1.Text = DecryptText(set022)
         End If
 
         If set023 = "" Or set023 = "0" Then
@@ -367,7 +367,7 @@ Public Class Preferences1
             If Replace(PassBoxF1.Text, " ", "") = "" Then
                 nodeA22.InnerText = "0"
             Else
-                nodeA22.InnerText = TextTxtEn(PassBoxF1.Text)
+                nodeA22.InnerText = EncryptText(PassBoxF1.Text)
             End If
 
             Dim nodeA23 As XmlNode = doc.SelectSingleNode("Data/Set23")
@@ -1111,10 +1111,10 @@ Public Class Preferences1
     End Sub
 
     ''' <summary>
-    ''' Set22 is stored with this function and read back with TextRTFDe. Every argument must match
+    ''' Set22 is stored with this function and read back with DecryptText. Every argument must match
     ''' between the two, or values already saved no longer decrypt to the same text.
     ''' </summary>
-    Function TextTxtEn(ByVal s As String) As String
+    Function EncryptText(ByVal s As String) As String
         Return RijndaelSimple.Encrypt(s, _
             "YOUR_PASSPHRASE", _
             "YOUR_SALT", _
@@ -1124,7 +1124,7 @@ Public Class Preferences1
             256)
     End Function
 
-    Function TextRTFDe(ByVal s As String) As String
+    Function DecryptText(ByVal s As String) As String
         Return RijndaelSimple.Decrypt(s, _
             "YOUR_PASSPHRASE", _
             "YOUR_SALT", _

@@ -17,7 +17,7 @@ Public Class PreferencesTests
     Public Sub LoadShowsTheSettingsAndCloseSavesThemEncryptingThePassword()
         WriteSetting("Set05", "1")
         WriteSetting("Set11", "Acme & Co")
-        WriteSetting("Set22", Prefs.TextTxtEn("old pw"))
+        WriteSetting("Set22", Prefs.EncryptText("old pw"))
         Raise(Main, "PreferencesToolStripMenuItem_Click")
         Try
             Assert.False(Main.Enabled)
@@ -38,7 +38,7 @@ Public Class PreferencesTests
             Assert.NotEqual("", Setting("Set" & n.ToString("00")))
         Next
         Assert.NotEqual("new pw", Setting("Set22"))
-        Assert.Equal("new pw", Prefs.TextRTFDe(Setting("Set22")))
+        Assert.Equal("new pw", Prefs.DecryptText(Setting("Set22")))
         Assert.Equal({"1", "NewCo", "0"}, {Settings.set001, Settings.set011, Settings.set014})
     End Sub
 
