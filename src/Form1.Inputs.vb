@@ -33,11 +33,11 @@ Partial Public Class Form1
         If set018 = "1" Then CheckBox6.Checked = True Else CheckBox6.Checked = False
         If set019 = "1" Then CheckBox7.Checked = True Else CheckBox7.Checked = False
         If set020 = "1" Then CheckBox8.Checked = True Else CheckBox8.Checked = False
-        Dim A1, A2, A3 As Boolean
-        If set021 = "" Or set021 = "0" Then A1 = False Else A1 = True
-        If set022 = "" Or set022 = "0" Then A2 = False Else A2 = True
-        If set023 = "" Or set023 = "0" Then A3 = False Else A3 = True
-        If A1 = True And A2 = True And A3 = True Then
+        Dim set21, set22, set23 As Boolean
+        If set021 = "" Or set021 = "0" Then set21 = False Else set21 = True
+        If set022 = "" Or set022 = "0" Then set22 = False Else set22 = True
+        If set023 = "" Or set023 = "0" Then set23 = False Else set23 = True
+        If set21 = True And set22 = True And set23 = True Then
             If set007 = "1" Then
                 CheckBox9.Checked = True
             End If
@@ -53,9 +53,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub UpdatesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles UpdatesToolStripMenuItem.Click
-        Dim A001 = False
-        If set001 = "1" Then A001 = True Else If MessageBox.Show("Are you sure you want to access developer's web site?", "Accessing the web", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then A001 = True
-        If A001 = True Then FormB.Show()
+        Dim showUpdates = False
+        If set001 = "1" Then showUpdates = True Else If MessageBox.Show("Are you sure you want to access developer's web site?", "Accessing the web", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then showUpdates = True
+        If showUpdates = True Then FormB.Show()
     End Sub
 
     Private Sub DownloadUpdatesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DownloadUpdatesToolStripMenuItem.Click
@@ -89,20 +89,20 @@ Partial Public Class Form1
 
     Public Sub LoadApp()
         ListView1.Items.Clear()
-        Dim lvs As XmlNodeList
+        Dim appNodes As XmlNodeList
         Dim doc As New System.Xml.XmlDocument
         doc.Load(settingsxml1)
-        lvs = doc.SelectNodes("Apps/Names")
-        Dim Versions As XmlNode
-        Dim versionA, Ver3 As String
-        Dim Ver2 As New ArrayList
-        For Each Versions In lvs
-            versionA = Versions.SelectSingleNode("AppName").InnerText
-            Dim i As Integer = Ver2.Add(versionA)
-            If set005 = "1" Then Ver2.Sort()
+        appNodes = doc.SelectNodes("Apps/Names")
+        Dim appNode As XmlNode
+        Dim appName As String
+        Dim appNames As New ArrayList
+        For Each appNode In appNodes
+            appName = appNode.SelectSingleNode("AppName").InnerText
+            appNames.Add(appName)
+            If set005 = "1" Then appNames.Sort()
         Next
-        For Each Ver3 In Ver2
-            ComboBox1.Items.Add(Ver3)
+        For Each appName In appNames
+            ComboBox1.Items.Add(appName)
         Next
         If ComboBox1.Items.Count >= 1 Then
             ComboBox1.SelectedIndex = 0
@@ -128,11 +128,11 @@ Partial Public Class Form1
         For i As Integer = 0 To files.Length - 1
             Dim fileinfo As New IO.FileInfo(files(i))
             If (fileinfo.Attributes And IO.FileAttributes.Directory) <> IO.FileAttributes.Directory Then
-                Dim QQQ1 As Integer = 0
-                For QQQ As Integer = 0 To ListView1.Items.Count - 1
-                    If ListView1.Items.Item(QQQ).SubItems(0).Text = fileinfo.FullName Then QQQ1 = QQQ1 + 1
+                Dim count As Integer = 0
+                For j As Integer = 0 To ListView1.Items.Count - 1
+                    If ListView1.Items.Item(j).SubItems(0).Text = fileinfo.FullName Then count = count + 1
                 Next
-                If QQQ1 = 0 Then
+                If count = 0 Then
                     If fileinfo.FullName.Contains(",") = False Then
                         ListView1.Items.Add(fileinfo.FullName)
                     End If
@@ -144,8 +144,8 @@ Partial Public Class Form1
     Private Sub ListView1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         If ListView1.SelectedItems.Count >= 1 Then
             Dim index As Integer = ListView1.SelectedItems(0).Index
-            Dim LB1 = ListView1.Items(index).SubItems(0).Text
-            ToolTip1.SetToolTip(Me.ListView1, LB1)
+            Dim fileName = ListView1.Items(index).SubItems(0).Text
+            ToolTip1.SetToolTip(Me.ListView1, fileName)
         Else
             ToolTip1.SetToolTip(Me.ListView1, "")
         End If
@@ -213,30 +213,21 @@ Partial Public Class Form1
     End Sub
 
     Function xGetItsDirectory(ByVal f As String) As String
-        Dim AAAA1t As String
-        AAAA1t = System.IO.Path.GetDirectoryName(f)
-        Return AAAA1t
+        Return System.IO.Path.GetDirectoryName(f)
     End Function
 
     Function xGetFName1(ByVal f As String) As String
-        Dim AAAA1t As String
-        AAAA1t = System.IO.Path.GetFileName(f)
-        Return AAAA1t
+        Return System.IO.Path.GetFileName(f)
     End Function
 
     Function xGetFName2(ByVal f As String) As String
-        Dim AAAA1t As String
-        AAAA1t = System.IO.Path.GetFileNameWithoutExtension(f)
-        Return AAAA1t
+        Return System.IO.Path.GetFileNameWithoutExtension(f)
     End Function
 
     Function xGetExt(ByVal f As String) As String
-        Dim AAAA1t As String
-        Dim AAAA, AAAA2 As String
-        AAAA = System.IO.Path.GetFileName(f)
-        AAAA2 = System.IO.Path.GetFileNameWithoutExtension(f)
-        AAAA1t = Mid(AAAA, Len(AAAA2) + 2)
-        Return AAAA1t
+        Dim fileName As String = System.IO.Path.GetFileName(f)
+        Dim baseName As String = System.IO.Path.GetFileNameWithoutExtension(f)
+        Return Mid(fileName, Len(baseName) + 2)
     End Function
 
     Private Sub CheckBox5_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox5.CheckedChanged
@@ -297,43 +288,43 @@ Partial Public Class Form1
     End Sub
 
     Private Sub FTypesBoxF1a_TextChanged(sender As System.Object, e As System.EventArgs) Handles FTypesBoxF1.TextChanged
-        Dim FT1 As String
-        FT1 = FTypesBoxF1.Text
-        Dim B1 As Integer
-        If Len(Replace(FT1, " ", "")) >= 1 Then B1 = 1 Else B1 = 0
-        Dim B2 As Integer
-        If FT1.Contains(" ") = True Or FT1.Contains(".") = True Or FT1.Contains(",") = True Then B2 = 0 Else B2 = 1
-        If B1 = 1 And B2 = 1 Then AddButton1.Enabled = True Else AddButton1.Enabled = False
+        Dim fileType As String
+        fileType = FTypesBoxF1.Text
+        Dim hasText As Integer
+        If Len(Replace(fileType, " ", "")) >= 1 Then hasText = 1 Else hasText = 0
+        Dim isOneType As Integer
+        If fileType.Contains(" ") = True Or fileType.Contains(".") = True Or fileType.Contains(",") = True Then isOneType = 0 Else isOneType = 1
+        If hasText = 1 And isOneType = 1 Then AddButton1.Enabled = True Else AddButton1.Enabled = False
     End Sub
 
     Private Sub FTypesBoxF2a_TextChanged(sender As System.Object, e As System.EventArgs) Handles FTypesBoxF2.TextChanged
-        Dim FT2 As String
-        FT2 = FTypesBoxF2.Text
-        Dim B1 As Integer
-        If Len(Replace(FT2, " ", "")) >= 2 Then B1 = 1 Else B1 = 0
-        Dim B2 As Integer
-        If FT2.Contains(" ") = True Or FT2.Contains(".") = True Then B2 = 0 Else If FT2.Contains(",") = True Then B2 = 1 Else B2 = 0
-        If B1 = 1 And B2 = 1 Then AddButton2.Enabled = True Else AddButton2.Enabled = False
+        Dim fileTypes As String
+        fileTypes = FTypesBoxF2.Text
+        Dim hasText As Integer
+        If Len(Replace(fileTypes, " ", "")) >= 2 Then hasText = 1 Else hasText = 0
+        Dim isList As Integer
+        If fileTypes.Contains(" ") = True Or fileTypes.Contains(".") = True Then isList = 0 Else If fileTypes.Contains(",") = True Then isList = 1 Else isList = 0
+        If hasText = 1 And isList = 1 Then AddButton2.Enabled = True Else AddButton2.Enabled = False
 
     End Sub
 
     Private Sub FTypesBoxF1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles FTypesBoxF1.KeyDown
-        Dim FT1 As String
-        FT1 = FTypesBoxF1.Text
-        Dim B1 As Integer
-        If Len(Replace(FT1, " ", "")) >= 1 Then B1 = 1 Else B1 = 0
-        Dim B2 As Integer
-        If FT1.Contains(" ") = True Or FT1.Contains(".") = True Or FT1.Contains(",") = True Then B2 = 0 Else B2 = 1
-        If B1 = 1 And B2 = 1 Then
+        Dim fileType As String
+        fileType = FTypesBoxF1.Text
+        Dim hasText As Integer
+        If Len(Replace(fileType, " ", "")) >= 1 Then hasText = 1 Else hasText = 0
+        Dim isOneType As Integer
+        If fileType.Contains(" ") = True Or fileType.Contains(".") = True Or fileType.Contains(",") = True Then isOneType = 0 Else isOneType = 1
+        If hasText = 1 And isOneType = 1 Then
             If e.KeyCode = Keys.Enter Then
                 Dim count As Integer = 0
                 For i As Integer = 0 To ListView2.Items.Count - 1
-                    If ListView2.Items.Item(i).SubItems(0).Text = FT1 Then
+                    If ListView2.Items.Item(i).SubItems(0).Text = fileType Then
                         count = count + 1
                     End If
                 Next
                 If (count = 0) Then
-                    ListView2.Items.Add(FT1)
+                    ListView2.Items.Add(fileType)
                     If set009 = "1" Then FTypesBoxF1.Text = ""
                 End If
             End If
@@ -341,29 +332,29 @@ Partial Public Class Form1
     End Sub
 
     Private Sub AddButton1_Click(sender As System.Object, e As System.EventArgs) Handles AddButton1.Click
-        Dim FT1 As String
-        FT1 = FTypesBoxF1.Text
+        Dim fileType As String
+        fileType = FTypesBoxF1.Text
         Dim count As Integer
         count = 0
         For i As Integer = 0 To ListView2.Items.Count - 1
-            If ListView2.Items.Item(i).SubItems(0).Text = FT1 Then
+            If ListView2.Items.Item(i).SubItems(0).Text = fileType Then
                 count = count + 1
             End If
         Next
         If count = 0 Then
-            ListView2.Items.Add(FT1)
+            ListView2.Items.Add(fileType)
             If set009 = "1" Then FTypesBoxF1.Text = ""
         End If
     End Sub
 
     Private Sub AddButton2_Click(sender As System.Object, e As System.EventArgs) Handles AddButton2.Click
-        Dim FT1 As String
-        Dim B1 As Integer
+        Dim fileType As String
+        Dim nTypes As Integer
         Try
-            B1 = CountFields(FTypesBoxF2.Text, ",")
-            For FT3 As Integer = 1 To B1
-                FT1 = Replace(NthField(FTypesBoxF2.Text, ",", FT3), " ", "")
-                If FT1 <> "" And Not ListView2.Items.Cast(Of ListViewItem)().Any(Function(item) item.Text = FT1) Then ListView2.Items.Add(FT1)
+            nTypes = CountFields(FTypesBoxF2.Text, ",")
+            For i As Integer = 1 To nTypes
+                fileType = Replace(NthField(FTypesBoxF2.Text, ",", i), " ", "")
+                If fileType <> "" And Not ListView2.Items.Cast(Of ListViewItem)().Any(Function(item) item.Text = fileType) Then ListView2.Items.Add(fileType)
             Next
             If set009 = "1" Then FTypesBoxF2.Text = ""
         Catch ex As Exception
@@ -384,9 +375,9 @@ Partial Public Class Form1
 
     Private Sub LayoutT2_Tick(sender As System.Object, e As System.EventArgs) Handles LayoutT2.Tick
         Try
-            Dim LV2Count2 As Integer
-            LV2Count2 = ListView2.Items.Count
-            If LV2Count2 <> LV2Count Then
+            Dim itemCount As Integer
+            itemCount = ListView2.Items.Count
+            If itemCount <> LV2Count Then
                 If CheckBox12.Checked = True Then
                     If set010 = "1" And ListView2.Items.Count >= 1 Then
                         iNameBoxF1.Text = ComboBox1.Text & "." & ListView2.Items.Item(0).SubItems(0).Text
@@ -394,7 +385,7 @@ Partial Public Class Form1
                         iNameBoxF1.Text = ComboBox1.Text
                     End If
                 End If
-                LV2Count = LV2Count2
+                LV2Count = itemCount
             End If
         Catch ex As Exception
         End Try

@@ -412,7 +412,6 @@ Public Class Preferences1
         Form1.Enabled = True
         Me.Hide()
 
-        Dim Rinix As New Restart()
         ' End stops the process at once without running further Visual Basic code, so FormClosed
         ' never runs on this path and the dialog position is not stored.
         Restart.Start(1000, Application.ExecutablePath)
@@ -857,8 +856,7 @@ Public Class Preferences1
 
         For Each xNode In xNodes
             xData = xNode.SelectSingleNode("AppName").InnerText
-            Dim xNew1 As ListViewItem = ListView1.Items.Add(xData)
-            xNew1 = Nothing
+            ListView1.Items.Add(xData)
         Next
 
     End Sub
@@ -890,15 +888,15 @@ Public Class Preferences1
 
     Private Sub AddButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton1.Click
 
-        Dim I1 As Integer = 0
-        For I2 As Integer = 0 To ListView1.Items.Count - 1
+        Dim count As Integer = 0
+        For i As Integer = 0 To ListView1.Items.Count - 1
             ' The duplicate test ignores case, so "Tool" and "tool" count as the same name.
-            If ListView1.Items(I2).SubItems(0).Text.ToLower = AddBoxF1.Text.ToLower Then
-                I1 = I1 + 1
+            If ListView1.Items(i).SubItems(0).Text.ToLower = AddBoxF1.Text.ToLower Then
+                count = count + 1
             End If
         Next
 
-        If I1 = 0 Then
+        If count = 0 Then
             ' The list is updated before AddApp because AddApp writes the file from the list.
             ListView1.Items.Add(AddBoxF1.Text)
             AddApp()
@@ -917,14 +915,14 @@ Public Class Preferences1
         If IsAddOkay = True Then
             If e.KeyCode = Keys.Enter Then
 
-                Dim I1 As Integer = 0
-                For I2 As Integer = 0 To ListView1.Items.Count - 1
-                    If ListView1.Items(I2).SubItems(0).Text.ToLower = AddBoxF1.Text.ToLower Then
-                        I1 = I1 + 1
+                Dim count As Integer = 0
+                For i As Integer = 0 To ListView1.Items.Count - 1
+                    If ListView1.Items(i).SubItems(0).Text.ToLower = AddBoxF1.Text.ToLower Then
+                        count = count + 1
                     End If
                 Next
 
-                If I1 = 0 Then
+                If count = 0 Then
                     ListView1.Items.Add(AddBoxF1.Text)
                     AddApp()
                     If CheckBox03.Checked = True Then AddBoxF1.Text = ""
@@ -951,7 +949,7 @@ Public Class Preferences1
             .Formatting = Formatting.Indented
             .WriteStartDocument()
             .WriteStartElement("Apps")
-            Dim xItem1 As New ListViewItem
+            Dim xItem1 As ListViewItem
             For Each xItem1 In ListView1.Items
                 .WriteStartElement("Names")
                 .WriteElementString("AppName", xItem1.SubItems(0).Text)
@@ -1040,18 +1038,15 @@ Public Class Preferences1
     End Sub
 
     Public Function xGetItsDirectory(ByVal f As String) As String
-        Dim result As String = Path.GetDirectoryName(f)
-        Return result
+        Return Path.GetDirectoryName(f)
     End Function
 
     Public Function xGetFName1(ByVal f As String) As String
-        Dim result As String = Path.GetFileName(f)
-        Return result
+        Return Path.GetFileName(f)
     End Function
 
     Public Function xGetFName2(ByVal f As String) As String
-        Dim result As String = Path.GetFileNameWithoutExtension(f)
-        Return result
+        Return Path.GetFileNameWithoutExtension(f)
     End Function
 
     ''' <summary>
@@ -1059,10 +1054,9 @@ Public Class Preferences1
     ''' "readme." in "readme.txt", which is "txt". A name with no extension gives "".
     ''' </summary>
     Public Function xGetExt(ByVal f As String) As String
-        Dim FILE_NAME As String = Path.GetFileName(f)
-        Dim FILE_NAME1 As String = Path.GetFileNameWithoutExtension(f)
-        Dim result As String = Mid(FILE_NAME, Len(FILE_NAME1) + 2)
-        Return result
+        Dim fileName As String = Path.GetFileName(f)
+        Dim baseName As String = Path.GetFileNameWithoutExtension(f)
+        Return Mid(fileName, Len(baseName) + 2)
     End Function
 
     Private Sub KeyBoxF1_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles KeyBoxF1.DragEnter
