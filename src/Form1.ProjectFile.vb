@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Xml.Serialization
-Imports Microsoft.Win32
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -12,11 +11,10 @@ Partial Public Class Form1
     Sub DocOpen2(ByVal assofile As String)
         Cursor = Cursors.WaitCursor
         Try
-            Dim xDocPath As String = assofile
             ' The file's root is an array of isScript, so this type must match the GetType used by
             ' both save handlers or files will not round-trip.
             Dim serializer As XmlSerializer = New XmlSerializer(GetType(isScript()))
-            Dim stream As FileStream = New FileStream(xDocPath, FileMode.Open)
+            Dim stream As FileStream = New FileStream(assofile, FileMode.Open)
             Dim novo() As isScript
             Using stream
                 novo = CType(serializer.Deserialize(stream), isScript())
@@ -25,10 +23,9 @@ Partial Public Class Form1
             ' values stay on screen. The save handlers always write exactly one entry.
             For Each scripts As isScript In novo
 
-                Dim aspec As String = scripts.aArchitecture
                 ' Only "0" selects RadioButton1a. Any other value, including a missing one,
                 ' selects RadioButton1b.
-                If aspec = "0" Then
+                If scripts.aArchitecture = "0" Then
                     RadioButton1a.Checked = True
                 Else
                     RadioButton1b.Checked = True
@@ -151,7 +148,7 @@ Partial Public Class Form1
 
                 ' Remembered only after the entry's values are applied, so Save writes back to the
                 ' file just loaded.
-                xfile = xDocPath
+                xfile = assofile
 
             Next
 
@@ -179,21 +176,15 @@ Partial Public Class Form1
 
         Try
             Dim novo(0) As isScript
-            Dim aCounter As Integer = 0
-            ' The body runs exactly once, because aCounter is 1 after the first pass.
-            Do
-                novo(0) = New isScript
+            novo(0) = New isScript
 
-                If RadioButton1a.Checked = True Then
-                    novo(0).aArchitecture = "0"
-                Else
-                    novo(0).aArchitecture = "1"
-                End If
+            If RadioButton1a.Checked = True Then
+                novo(0).aArchitecture = "0"
+            Else
+                novo(0).aArchitecture = "1"
+            End If
 
-                novo(0).aName = ComboBox1.Text
-
-                aCounter += 1
-            Loop Until aCounter > 0
+            novo(0).aName = ComboBox1.Text
 
             novo(0).aVersion = VersionBoxF1.Text
             novo(0).aCompany = CompanyBoxF1.Text
@@ -343,20 +334,15 @@ Partial Public Class Form1
                     ' This builds the same one-element array as SaveToolStripMenuItem_Click, so
                     ' the two handlers must be changed together to keep the file layout identical.
                     Dim novo(0) As isScript
-                    Dim aCounter As Integer = 0
-                    Do
-                        novo(0) = New isScript
+                    novo(0) = New isScript
 
-                        If RadioButton1a.Checked = True Then
-                            novo(0).aArchitecture = "0"
-                        Else
-                            novo(0).aArchitecture = "1"
-                        End If
+                    If RadioButton1a.Checked = True Then
+                        novo(0).aArchitecture = "0"
+                    Else
+                        novo(0).aArchitecture = "1"
+                    End If
 
-                        novo(0).aName = ComboBox1.Text
-
-                        aCounter += 1
-                    Loop Until aCounter > 0
+                    novo(0).aName = ComboBox1.Text
 
                     novo(0).aVersion = VersionBoxF1.Text
                     novo(0).aCompany = CompanyBoxF1.Text

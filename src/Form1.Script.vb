@@ -459,28 +459,28 @@ Partial Public Class Form1
         End If
         ISS_App24 = vbCrLf
         Dim i7 As Integer
-        Dim ss1 As String
-        Dim ss2 As String
-        Dim ss3 As String
+        Dim registrySection As String
+        Dim registryLines As String
+        Dim internalName As String
         If CheckBox11.Checked = True Then
-            ss1 = ""
-            ss2 = ""
-            ss3 = iNameBoxF1.Text
-            ss1 = "[Registry]" + vbCrLf
+            registrySection = ""
+            registryLines = ""
+            internalName = iNameBoxF1.Text
+            registrySection = "[Registry]" + vbCrLf
             For i7 = 0 To ListView2.Items.Count - 1
-                Dim i8 As String
-                i8 = ListView2.Items(i7).SubItems(0).Text
+                Dim extension As String
+                extension = ListView2.Items(i7).SubItems(0).Text
                 ' Each listed extension gets four registry lines, with the internal name as the
                 ' class key. Example: extension "abc" and internal name "Abc.Doc" give HKCR\.abc =
                 ' Abc.Doc, plus HKCR\Abc.Doc with DefaultIcon and shell\open\command. Entries are
                 ' stored without the dot, because one is prepended here. Doubled quotes inside a
                 ' quoted value are literal quotes, so the command reads "{app}\exe" "%1".
-                ss2 = ss2 + "Root: HKCR; Subkey: " + Chr(34) + "." + i8 + Chr(34) + "; ValueType: string; ValueName: " + Chr(34) + Chr(34) + "; ValueData: " + Chr(34) + ss3 + Chr(34) + "; Flags: uninsdeletevalue" + vbCrLf + _
-                "Root: HKCR; Subkey: " + Chr(34) + ss3 + Chr(34) + "; ValueType: string; ValueName: " + Chr(34) + Chr(34) + "; ValueData: " + Chr(34) + "My Program File" + Chr(34) + "; Flags: uninsdeletekey" + vbCrLf + _
-                "Root: HKCR; Subkey: " + Chr(34) + ss3 + "\DefaultIcon" + Chr(34) + "; ValueType: string; ValueName: " + Chr(34) + Chr(34) + "; ValueData: " + Chr(34) + "{app}\{#MyAppExeName},0" + Chr(34) + vbCrLf + _
-                "Root: HKCR; Subkey: " + Chr(34) + ss3 + "\shell\open\command" + Chr(34) + "; ValueType: string; ValueName: " + Chr(34) + Chr(34) + "; ValueData: " + Chr(34) + Chr(34) + Chr(34) + "{app}\{#MyAppExeName}" + Chr(34) + Chr(34) + " " + Chr(34) + Chr(34) + "%1" + Chr(34) + Chr(34) + Chr(34) + vbCrLf
+                registryLines = registryLines + "Root: HKCR; Subkey: " + Chr(34) + "." + extension + Chr(34) + "; ValueType: string; ValueName: " + Chr(34) + Chr(34) + "; ValueData: " + Chr(34) + internalName + Chr(34) + "; Flags: uninsdeletevalue" + vbCrLf + _
+                "Root: HKCR; Subkey: " + Chr(34) + internalName + Chr(34) + "; ValueType: string; ValueName: " + Chr(34) + Chr(34) + "; ValueData: " + Chr(34) + "My Program File" + Chr(34) + "; Flags: uninsdeletekey" + vbCrLf + _
+                "Root: HKCR; Subkey: " + Chr(34) + internalName + "\DefaultIcon" + Chr(34) + "; ValueType: string; ValueName: " + Chr(34) + Chr(34) + "; ValueData: " + Chr(34) + "{app}\{#MyAppExeName},0" + Chr(34) + vbCrLf + _
+                "Root: HKCR; Subkey: " + Chr(34) + internalName + "\shell\open\command" + Chr(34) + "; ValueType: string; ValueName: " + Chr(34) + Chr(34) + "; ValueData: " + Chr(34) + Chr(34) + Chr(34) + "{app}\{#MyAppExeName}" + Chr(34) + Chr(34) + " " + Chr(34) + Chr(34) + "%1" + Chr(34) + Chr(34) + Chr(34) + vbCrLf
             Next
-            ISS_Registry1 = ss1 + ss2
+            ISS_Registry1 = registrySection + registryLines
         Else
             ISS_Registry1 = ""
         End If
@@ -538,8 +538,6 @@ Partial Public Class Form1
         End With
         Dim set1 As String
         set1 = set002
-        Dim VBFolder As Integer
-        VBFolder = 0
 
         If Directory.Exists(set1) = False Then
             OFD1.InitialDirectory = set002
@@ -709,11 +707,6 @@ Partial Public Class Form1
 
     End Sub
 
-    ' ==============================================================================
-
-#Region " Prop Interface "
-
-#End Region
 
 
 End Class
