@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Security.Permissions
 Imports System.Xml
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -36,13 +35,13 @@ Partial Public Class Form1
         '
         If set002 = "" Or set002 = "0" Then
             set002 = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
-            CType(OutputBoxF1, TextBox).Text = set002
+            OutputBoxF1.Text = set002
         Else
             'Or Directory no longer exists ?
             If Not Directory.Exists(set002) Then
                 set002 = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
             End If
-            CType(OutputBoxF1, TextBox).Text = set002
+            OutputBoxF1.Text = set002
         End If
         'Save to file output
         If set003 = "" Or set003 = "0" Then
@@ -55,25 +54,25 @@ Partial Public Class Form1
         End If
         '---
         If set011 = "" Or set011 = "0" Then
-            CType(CompanyBoxF1, TextBox).Text = ""
+            CompanyBoxF1.Text = ""
         Else
-            CType(CompanyBoxF1, TextBox).Text = set011
+            CompanyBoxF1.Text = set011
         End If
         If set012 = "" Or set012 = "0" Then
             ' An unset web address is prefilled with the scheme, so only the host is left to type.
-            CType(URLBoxF1, TextBox).Text = "http://"
+            URLBoxF1.Text = "http://"
         Else
-            CType(URLBoxF1, TextBox).Text = set012
+            URLBoxF1.Text = set012
         End If
         If set013 = "" Or set013 = "0" Then
-            CType(LicenseBoxF1, TextBox).Text = ""
+            LicenseBoxF1.Text = ""
         Else
-            CType(LicenseBoxF1, TextBox).Text = set013
+            LicenseBoxF1.Text = set013
         End If
         If set014 = "" Or set014 = "0" Then
-            CType(SetupBoxF1, TextBox).Text = "Setup"
+            SetupBoxF1.Text = "Setup"
         Else
-            CType(SetupBoxF1, TextBox).Text = set014
+            SetupBoxF1.Text = set014
         End If
         ' Only the exact value "1" ticks these boxes; any other text, including "", clears them.
         If set015 = "1" Then CheckBox3.Checked = True Else CheckBox3.Checked = False
@@ -112,7 +111,6 @@ Partial Public Class Form1
         ControlsOver()
     End Sub
 
-    'Handles Me.FormClosed ( in Form1.vb )
     Private Sub Form1_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         If Form20 = True Then Form2.Close()
         If Form30 = True Then Form3.Close()
@@ -132,7 +130,6 @@ Partial Public Class Form1
         End
     End Sub
 
-    'Handles Me.Resize ( in Form1.vb )
     Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         Try
             'NA
@@ -140,7 +137,6 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    'Handles Me.ResizeEnd ( in Form1.vb )
     Private Sub Form1_ResizeEnd(sender As Object, e As EventArgs) Handles Me.ResizeEnd
         ' The settings file is reloaded and saved on every resize end, so a change to it made
         ' elsewhere since load is kept. If a node is missing, the error is swallowed by the
@@ -163,7 +159,6 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    'Handles Me.Move ( in Form1.vb )
     Private Sub Form1_Move(sender As Object, e As EventArgs) Handles Me.Move
         Dim xDocument As New XmlDocument
         Dim xRoot As XmlNode
@@ -201,7 +196,6 @@ Partial Public Class Form1
 #Region "Form Fade On Start/Close"
 
     'Form opacity increasing
-    'Handles OpacityT1.Tick ( in Form1.vb )
     Private Sub OpacityT1_Tick(sender As Object, e As EventArgs) Handles OpacityT1.Tick
         ' Each tick adds 0.25, so starting from 0 the form is fully opaque after four ticks.
         Me.Opacity = Me.Opacity + 0.25
@@ -209,7 +203,6 @@ Partial Public Class Form1
     End Sub
 
     'Form opacity decreasing
-    'Handles ExitToolStripMenuItem.Click ( in Form1.vb )
     Private Sub QuitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         If Form20 = True Then Form2.Close()
         If Form30 = True Then Form3.Close()
@@ -233,7 +226,6 @@ Partial Public Class Form1
     '---- HELP MENU -----
     'Added new code to direct to web sites
 
-    'Handles MyAppsWebsiteToolStripMenuItem.Click ( in Form1.vb )
     Private Sub MyAppsWebsiteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MyAppsWebsiteToolStripMenuItem.Click
         ' set001 = "1" skips the confirmation and opens the page directly; any other value asks
         ' first.
@@ -247,7 +239,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-    'Handles UsersGuideToolStripMenuItem.Click ( in Form1.vb )
     Private Sub UsersGuideToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles UsersGuideToolStripMenuItem.Click
         If set001 = "1" Then
             System.Diagnostics.Process.Start("http://www.vendor.example/software/isscript/usersguide.php")
@@ -258,7 +249,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-    'Handles VersionHistoryToolStripMenuItem.Click ( in Form1.vb )
     Private Sub VersionHistoryToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles VersionHistoryToolStripMenuItem.Click
         If set001 = "1" Then
             System.Diagnostics.Process.Start("http://www.vendor.example/software/isscript.php#history")
@@ -270,7 +260,6 @@ Partial Public Class Form1
     End Sub
 
 
-    'Handles SupportToolStripMenuItem.Click ( in Form1.vb )
     Private Sub SupportToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles SupportToolStripMenuItem.Click
         If set001 = "1" Then
             System.Diagnostics.Process.Start("http://support.vendor.example/?p=2926")
@@ -282,7 +271,6 @@ Partial Public Class Form1
     End Sub
 
     '... Other Form Calls - Changed settings code ....
-    'Handles PreferencesToolStripMenuItem.Click ( in Form1.vb )
     Private Sub PreferencesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PreferencesToolStripMenuItem.Click
         'Allow width all settings
         Try
@@ -319,7 +307,6 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    'Handles AboutMyAppToolStripMenuItem.Click ( in Form1.vb )
     Private Sub AboutMyAppToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutMyAppToolStripMenuItem.Click
         ' Placed before ShowDialog, which returns only after AboutBox1 closes.
         AboutBox1.Top = Me.Top + 100
@@ -333,7 +320,6 @@ Partial Public Class Form1
 
     '----- Menu Functons ------
     'EDIT MENU
-    'Handles CutToolStripMenuItem.Click ( in Form1.vb )
     Private Sub CutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CutToolStripMenuItem.Click
         ' RichTextBox and TextBox share a base class but neither derives from the other, so at
         ' most one of the two branches runs.
@@ -345,7 +331,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-    'Handles CopyToolStripMenuItem.Click ( in Form1.vb )
     Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
             ' A rich text box copies its selection as RTF only, so formatting is kept.
@@ -360,7 +345,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-    'Handles PasteToolStripMenuItem.Click ( in Form1.vb )
     Private Sub PasteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PasteToolStripMenuItem.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
             CType(Me.ActiveControl, RichTextBox).Paste()
@@ -370,7 +354,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-    'Handles SelectAllToolStripMenuItem.Click ( in Form1.vb )
     Private Sub SelectAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SelectAllToolStripMenuItem.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
             CType(Me.ActiveControl, RichTextBox).SelectAll()
@@ -380,7 +363,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-    'Handles CutToolStripMenuItem1.Click ( in Form1.vb )
     Private Sub CutToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles CutToolStripMenuItem1.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
             CType(Me.ActiveControl, RichTextBox).Cut()
@@ -390,7 +372,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-    'Handles CopyToolStripMenuItem1.Click ( in Form1.vb )
     Private Sub CopyToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem1.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
             Dim sData As String = CType(Me.ActiveControl, RichTextBox).SelectedRtf
@@ -402,7 +383,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-    'Handles PasteToolStripMenuItem1.Click ( in Form1.vb )
     Private Sub PasteToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles PasteToolStripMenuItem1.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
             CType(Me.ActiveControl, RichTextBox).Paste()
@@ -412,7 +392,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-    'Handles SelectAllToolStripMenuItem1.Click ( in Form1.vb )
     Private Sub SelectAllToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles SelectAllToolStripMenuItem1.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
             CType(Me.ActiveControl, RichTextBox).SelectAll()
@@ -422,7 +401,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-    'Handles LowercaseToolStripMenuItem.Click ( in Form1.vb )
     Private Sub LowercaseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LowercaseToolStripMenuItem.Click
         ' Only a focused TextBox is changed, and any other focused control is left alone. The
         ' whole text is converted, not just the selection.
@@ -431,7 +409,6 @@ Partial Public Class Form1
         If x IsNot Nothing Then x.Text = x.Text.ToLower
     End Sub
 
-    'Handles UppercaseToolStripMenuItem.Click ( in Form1.vb )
     Private Sub UppercaseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UppercaseToolStripMenuItem.Click
         Dim x As TextBox
         x = TryCast(Me.ActiveControl, TextBox)
@@ -446,18 +423,17 @@ Partial Public Class Form1
     Sub ControlsOver()
     End Sub
 
-    'Handles MenuItemsT1.Tick ( in Form1.vb )
     Private Sub MenuItemsT1_Tick(sender As Object, e As EventArgs) Handles MenuItemsT1.Tick
         ' This timer polls the focused control and enables each edit command only when it can act,
         ' for both menus at once.
         If TypeOf Me.ActiveControl Is TextBox Then
             ' Copy and Cut need more than one selected character; a single-character selection
             ' leaves them disabled.
-            If CType((Me.ActiveControl), TextBox).SelectionLength > 1 Then
+            If CType(Me.ActiveControl, TextBox).SelectionLength > 1 Then
                 CopyToolStripMenuItem.Enabled = True : CopyToolStripMenuItem1.Enabled = True
                 ' Lowercase and Uppercase are changed only here, so in every other branch they
                 ' keep whatever state they last had.
-                If CType((Me.ActiveControl), TextBox).ReadOnly = False Then
+                If CType(Me.ActiveControl, TextBox).ReadOnly = False Then
                     CutToolStripMenuItem.Enabled = True : CutToolStripMenuItem1.Enabled = True
                     LowercaseToolStripMenuItem.Enabled = True : UppercaseToolStripMenuItem.Enabled = True
                 Else
@@ -470,7 +446,7 @@ Partial Public Class Form1
             End If
             ' Paste needs text on the clipboard and an editable box.
             If Clipboard.ContainsText = True Then
-                If CType((Me.ActiveControl), TextBox).ReadOnly = False Then
+                If CType(Me.ActiveControl, TextBox).ReadOnly = False Then
                     PasteToolStripMenuItem.Enabled = True : PasteToolStripMenuItem1.Enabled = True
                 Else
                     PasteToolStripMenuItem.Enabled = False : PasteToolStripMenuItem1.Enabled = False
@@ -478,7 +454,7 @@ Partial Public Class Form1
             Else
                 PasteToolStripMenuItem.Enabled = False : PasteToolStripMenuItem1.Enabled = False
             End If
-            If CType((Me.ActiveControl), TextBox).TextLength >= 1 Then
+            If CType(Me.ActiveControl, TextBox).TextLength >= 1 Then
                 SelectAllToolStripMenuItem.Enabled = True : SelectAllToolStripMenuItem1.Enabled = True
             Else
                 SelectAllToolStripMenuItem.Enabled = False : SelectAllToolStripMenuItem1.Enabled = False
@@ -486,7 +462,7 @@ Partial Public Class Form1
         ElseIf TypeOf Me.ActiveControl Is RichTextBox Then
             ' In a rich text box, Cut is enabled for any selection of two or more characters,
             ' whether or not the box is read-only.
-            If CType((Me.ActiveControl), RichTextBox).SelectionLength > 1 Then
+            If CType(Me.ActiveControl, RichTextBox).SelectionLength > 1 Then
                 CopyToolStripMenuItem.Enabled = True : CopyToolStripMenuItem1.Enabled = True
                 CutToolStripMenuItem.Enabled = True : CutToolStripMenuItem1.Enabled = True
             Else
@@ -494,7 +470,7 @@ Partial Public Class Form1
                 CutToolStripMenuItem.Enabled = False : CutToolStripMenuItem1.Enabled = False
             End If
             If Clipboard.ContainsText = True Then
-                If CType((Me.ActiveControl), RichTextBox).ReadOnly = False Then
+                If CType(Me.ActiveControl, RichTextBox).ReadOnly = False Then
                     PasteToolStripMenuItem.Enabled = True : PasteToolStripMenuItem1.Enabled = True
                 Else
                     PasteToolStripMenuItem.Enabled = False : PasteToolStripMenuItem1.Enabled = False
@@ -502,7 +478,7 @@ Partial Public Class Form1
             Else
                 PasteToolStripMenuItem.Enabled = False : PasteToolStripMenuItem1.Enabled = False
             End If
-            If CType((Me.ActiveControl), RichTextBox).TextLength >= 1 Then
+            If CType(Me.ActiveControl, RichTextBox).TextLength >= 1 Then
                 SelectAllToolStripMenuItem.Enabled = True : SelectAllToolStripMenuItem1.Enabled = True
             Else
                 SelectAllToolStripMenuItem.Enabled = False : SelectAllToolStripMenuItem1.Enabled = False
@@ -515,7 +491,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-    'Handles MenuItemsT2.Tick ( in Form1.vb )
     Private Sub MenuItemsT2_Tick(sender As Object, e As EventArgs) Handles MenuItemsT2.Tick
         ' ListView2 drives the unnumbered Remove items and ListView1 drives the items ending in 1.
         If ListView2.SelectedItems.Count >= 1 Then RemoveToolStripMenuItem.Enabled = True Else RemoveToolStripMenuItem.Enabled = False
@@ -531,7 +506,6 @@ Partial Public Class Form1
     End Sub
 
     'Toolbutton - settings
-    'Handles ToolStripButton1.Click ( in Form1.vb )
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
         Try
             Dim xDocument As New XmlDocument
