@@ -50,16 +50,16 @@ Partial Public Class Form1
         Dim verif4 As Integer
         ' An empty file list counts as valid. A non-empty list passes if at least one entry exists
         ' on disk, not all of them.
-        Dim i2 As Integer = 0
-        Dim i3 As Integer = ListView1.Items.Count
-        If i3 >= 1 Then
-            For i1 = 0 To i3 - 1
+        Dim existingFiles As Integer = 0
+        Dim fileCount As Integer = ListView1.Items.Count
+        If fileCount >= 1 Then
+            For i1 = 0 To fileCount - 1
                 If IO.File.Exists(ListView1.Items(i1).SubItems(0).Text) Then
-                    i2 = i2 + 1
+                    existingFiles = existingFiles + 1
                 End If
             Next
 
-            If i2 >= 1 Then
+            If existingFiles >= 1 Then
                 verif4 = 1
                 VLabel4.Visible = False
             Else
@@ -140,14 +140,14 @@ Partial Public Class Form1
             VLabel8.Visible = False
         End If
         '----- select language -----
-        Dim i5 As Integer = 0
+        Dim checkedLanguages As Integer = 0
         For i4 = 0 To CheckedListBox1.Items.Count - 1
             If CheckedListBox1.GetItemCheckState(i4) = CheckState.Checked Then
-                i5 = i5 + 1
+                checkedLanguages = checkedLanguages + 1
             End If
         Next
         Dim verif9 As Integer
-        If i5 >= 1 Then
+        If checkedLanguages >= 1 Then
             verif9 = 1
             VLabel9.Visible = False
         Else
@@ -551,13 +551,13 @@ Partial Public Class Form1
             Try
                 filename = OFD1.FileName
                 Dim arrayScript() As isScript
-                Dim deserr As New Xml.Serialization.XmlSerializer(GetType(isScript()))
+                Dim serializer As New Xml.Serialization.XmlSerializer(GetType(isScript()))
                 Dim fstream As New IO.FileStream(filename, FileMode.Open)
                 Dim tmpclass As isScript
                 ' For each element, every field below is applied to the form. With more than one
                 ' element, the last one sets the scalar fields.
                 Using fstream
-                    arrayScript = deserr.Deserialize(fstream)
+                    arrayScript = serializer.Deserialize(fstream)
                 End Using
                 For Each tmpclass In arrayScript
 
@@ -631,15 +631,15 @@ Partial Public Class Form1
                             CheckBox8.Checked = True
                         End If
 
-                        Dim sS As String
+                        Dim aLangs As String
                         Dim i3 As Integer
                         Dim i4 As Integer
-                        sS = .aLanguage
+                        aLangs = .aLanguage
                         ' Field i of the comma-separated language string sets item i-1. Only "1"
                         ' checks an item, and any other value clears it.
-                        i3 = CountFields(sS, ",")
+                        i3 = CountFields(aLangs, ",")
                         For i4 = 1 To i3
-                            If NthField(sS, ",", i4) = "1" Then
+                            If NthField(aLangs, ",", i4) = "1" Then
                                 CheckedListBox1.SetItemChecked(i4 - 1, True)
                             Else
                                 CheckedListBox1.SetItemChecked(i4 - 1, False)
@@ -661,19 +661,19 @@ Partial Public Class Form1
                         ' The extension list uses the same encoding as aList1: "0" means empty,
                         ' otherwise the entries are comma-separated.
                         If .aList2 <> "0" Then
-                            Dim aex As String
+                            Dim aExt As String
                             Dim x1 As Integer
                             Dim x2 As Integer
-                            aex = .aList2
-                            If aex.Contains(",") Then
-                                x1 = CountFields(aex, ",")
+                            aExt = .aList2
+                            If aExt.Contains(",") Then
+                                x1 = CountFields(aExt, ",")
                                 ListView2.Items.Clear()
                                 For x2 = 1 To x1
-                                    ListView2.Items.Add(NthField(aex, ",", x2))
+                                    ListView2.Items.Add(NthField(aExt, ",", x2))
                                 Next
                             Else
                                 ListView2.Items.Clear()
-                                ListView2.Items.Add(aex)
+                                ListView2.Items.Add(aExt)
                             End If
                         Else
                             ListView2.Items.Clear()

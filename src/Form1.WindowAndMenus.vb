@@ -6,7 +6,7 @@ Partial Public Class Form1
 #Region "Form load/inactive"
     ''' <summary>
     ''' Setup order matters: both folders must exist before CreateSettings writes into them, and
-    ''' ReadSettings must fill set0a and set0b before they position the form.
+    ''' ReadSettings must fill winLeft and winTop before they position the form.
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Close if more than one
@@ -25,9 +25,9 @@ Partial Public Class Form1
         'Create settings.xml file if not there, then read it
         SettingsFile.CreateSettings()
         Settings.ReadSettings()
-        ' set0a and set0b must hold whole numbers, because CInt throws on other text.
-        Me.Left = CInt(set0a)
-        Me.Top = CInt(set0b)
+        ' winLeft and winTop must hold whole numbers, because CInt throws on other text.
+        Me.Left = CInt(winLeft)
+        Me.Top = CInt(winTop)
         settingsxml1 = Path.GetFullPath(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & CompanyFolder & "\" & AppFolder & "\Apps.xml")
         ' Apps.xml is optional and is loaded only when it is present.
         If File.Exists(settingsxml1) Then LoadApp()

@@ -721,9 +721,9 @@ Public Class Preferences1
             IsEditOkay = False
         End If
 
-        Dim OutputText As String = AddBoxF1.Text
-        If Replace(OutputText, " ", "") <> "" Then
-            If Len(Replace(OutputText, " ", "")) >= 3 Then
+        Dim addText As String = AddBoxF1.Text
+        If Replace(addText, " ", "") <> "" Then
+            If Len(Replace(addText, " ", "")) >= 3 Then
                 If ListView1.SelectedItems.Count = 0 Then
                     AddButton1.Enabled = True
                     AddButton1.ForeColor = Color.Black
@@ -750,9 +750,9 @@ Public Class Preferences1
 
         ' OpenButton1 opens a folder browser that starts at the current path, and the path changes
         ' only when the user confirms with OK.
-        Dim objWindowsShell As New System.Windows.Forms.FolderBrowserDialog
+        Dim fbd As New System.Windows.Forms.FolderBrowserDialog
 
-        With objWindowsShell
+        With fbd
 
             If PathBox1.Text = "" Then
                 .RootFolder = System.Environment.SpecialFolder.Desktop
@@ -784,9 +784,9 @@ Public Class Preferences1
 
     Private Sub SelectButtonB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectButtonB1.Click
 
-        Dim objWindowsShell As New System.Windows.Forms.FolderBrowserDialog
+        Dim fbd As New System.Windows.Forms.FolderBrowserDialog
 
-        With objWindowsShell
+        With fbd
 
             If PathBoxB1.Text = "" Then
                 .RootFolder = System.Environment.SpecialFolder.Desktop

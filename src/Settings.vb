@@ -6,10 +6,10 @@ Module Settings
     ''' <summary>
     ''' Window left, top, width and height, in that order, kept as text.
     ''' </summary>
-    Public set0a As String
-    Public set0b As String
-    Public set0c As String
-    Public set0d As String
+    Public winLeft As String
+    Public winTop As String
+    Public winWidth As String
+    Public winHeight As String
 
     ''' <summary>
     ''' ReadSettings fills only set001 through set039. Each keeps its previous value (Nothing at
@@ -83,15 +83,15 @@ Module Settings
                         ' ReadInnerXml moves the reader past the end tag of the element. The
                         ' checks that follow in this pass then test whatever node comes after it,
                         ' not the element just read.
-                        If reader.Name = "WinLeft" Then set0a = reader.ReadInnerXml()
+                        If reader.Name = "WinLeft" Then winLeft = reader.ReadInnerXml()
                         ' CInt turns the top value into an Integer, and it is stored back as text,
                         ' so "12.6" becomes "13" and "12.5" becomes "12" (halves round to even).
                         ' An empty or non-numeric value throws and ends the read in the Catch.
                         ' WinHeight below works the same way, while WinLeft and WinWidth are kept
                         ' exactly as written.
-                        If reader.Name = "WinTop" Then set0b = CInt(reader.ReadInnerXml())
-                        If reader.Name = "WinWidth" Then set0c = reader.ReadInnerXml()
-                        If reader.Name = "WinHeight" Then set0d = CInt(reader.ReadInnerXml())
+                        If reader.Name = "WinTop" Then winTop = CInt(reader.ReadInnerXml())
+                        If reader.Name = "WinWidth" Then winWidth = reader.ReadInnerXml()
+                        If reader.Name = "WinHeight" Then winHeight = CInt(reader.ReadInnerXml())
 
                         ' ReadInnerXml returns the element content still in escaped form, so the
                         ' five predefined XML entities are turned back into their characters. For
