@@ -536,13 +536,11 @@ Partial Public Class Form1
             .Filter = "isScript project file|*.isc"
             .Multiselect = False
         End With
-        Dim set1 As String
-        set1 = set002
 
-        If Directory.Exists(set1) = False Then
+        If Directory.Exists(set002) = False Then
             OFD1.InitialDirectory = set002
         Else
-            OFD1.InitialDirectory = set1
+            OFD1.InitialDirectory = set002
         End If
 
         If OFD1.ShowDialog = DialogResult.OK Then

@@ -434,16 +434,16 @@ Public Class Preferences1
         ' The fade-in timer is stopped first so a late tick cannot raise Opacity while the
         ' fade-out loop lowers it.
         OpacityT1.Enabled = False
-        ' Fade-out runs on the UI thread: T1 goes 100, 90, ... 10, giving Opacity 1.0 down to 0.1
+        ' Fade-out runs on the UI thread: Op goes 100, 90, ... 10, giving Opacity 1.0 down to 0.1
         ' in ten steps of about 5 ms each plus a repaint.
-        Dim T1 As Integer = 100
+        Dim Op As Integer = 100
         Do
-            Opacity = T1 / 100
+            Opacity = Op / 100
             Refresh()
 
             Threading.Thread.Sleep(5)
-            T1 = T1 - 10
-        Loop While T1 >= 10
+            Op = Op - 10
+        Loop While Op >= 10
 
 
     End Sub
