@@ -463,7 +463,6 @@ Partial Public Class Form1
         Dim registryLines As String
         Dim internalName As String
         If CheckBox11.Checked = True Then
-            registrySection = ""
             registryLines = ""
             internalName = iNameBoxF1.Text
             registrySection = "[Registry]" + vbCrLf

@@ -17,10 +17,10 @@ Partial Public Class Form1
         If Not Directory.Exists(folder) Then
             My.Computer.FileSystem.CreateDirectory(folder)
         End If
-        Dim fold2 As String
-        fold2 = Path.GetFullPath(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & CompanyFolder & "\" & AppFolder)
-        If Not Directory.Exists(fold2) Then
-            My.Computer.FileSystem.CreateDirectory(fold2)
+        Dim appDir As String
+        appDir = Path.GetFullPath(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & CompanyFolder & "\" & AppFolder)
+        If Not Directory.Exists(appDir) Then
+            My.Computer.FileSystem.CreateDirectory(appDir)
         End If
         'Create settings.xml file if not there, then read it
         SettingsFile.CreateSettings()
