@@ -14,9 +14,8 @@ Partial Public Class Form1
             ' The file's root is an array of isScript, so this type must match the GetType used by
             ' both save handlers or files will not round-trip.
             Dim serializer As XmlSerializer = New XmlSerializer(GetType(isScript()))
-            Dim stream As FileStream = New FileStream(assofile, FileMode.Open)
             Dim novo() As isScript
-            Using stream
+            Using stream As New FileStream(assofile, FileMode.Open)
                 novo = CType(serializer.Deserialize(stream), isScript())
             End Using
             ' Each entry overwrites the same controls, so with several entries the last one's

@@ -549,11 +549,10 @@ Partial Public Class Form1
                 filename = OFD1.FileName
                 Dim arrayScript() As isScript
                 Dim serializer As New Xml.Serialization.XmlSerializer(GetType(isScript()))
-                Dim fstream As New IO.FileStream(filename, FileMode.Open)
                 Dim tmpclass As isScript
                 ' For each element, every field below is applied to the form. With more than one
                 ' element, the last one sets the scalar fields.
-                Using fstream
+                Using fstream As New IO.FileStream(filename, FileMode.Open)
                     arrayScript = serializer.Deserialize(fstream)
                 End Using
                 For Each tmpclass In arrayScript
